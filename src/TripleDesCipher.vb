@@ -1,0 +1,23 @@
+Imports System
+Imports System.Security.Cryptography
+
+Public NotInheritable Class TripleDesCipher
+
+#Region " // Declarations "
+
+    Private m_Cryptography As SymmetricAlgorithm
+
+#End Region
+
+    ''' <summary>
+    ''' Initializes a new instance of the <see cref="TripleDesCipher" /> class.
+    ''' </summary>
+    Public Sub New()
+
+        m_Cryptography = New TripleDESCryptoServiceProvider
+        m_Cryptography.Key = Convert.FromBase64String("7+lR0WDnhsck34Dr9NQJZhKr4eMAXBaY")
+        m_Cryptography.IV = Convert.FromBase64String("MDIwNDA2MDgwMTAzMDUwNw==")
+
+    End Sub
+
+End Class
