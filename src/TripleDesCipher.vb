@@ -20,4 +20,14 @@ Public NotInheritable Class TripleDesCipher
 
     End Sub
 
+    ''' <summary>
+    ''' Decrypts Base64 text with the class's key and IV and returns it as text.
+    ''' </summary>
+    Public Function DecryptString(ByVal value As String) As String
+
+        Dim buffer As Byte() = Convert.FromBase64String(value)
+        Return System.Text.Encoding.UTF8.GetString(m_Cryptography.CreateDecryptor().TransformFinalBlock(buffer, 0, buffer.Length))
+
+    End Function
+
 End Class
