@@ -8,11 +8,11 @@ Public Class frmMain
 #Region "Form Control"
 
     ''' <summary>
-    ''' End stops the process at once; no later shutdown code runs.
+    ''' My.Application shuts down after this form closes and saves My.Settings then.
     ''' </summary>
     Private Sub frmMain_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
-        End 'we have no extra cleanup
+        'we have no extra cleanup
 
     End Sub
 
