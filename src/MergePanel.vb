@@ -162,15 +162,19 @@ Partial Public NotInheritable Class MergePanel
                 document.SecuritySettings.UserPassword = txtPassword.Text
             End If
 
+            ' Every page has the same size and margins.
+            Dim pageWidth As XUnit = XUnit.FromInch(Val(txtWidth.Text))
+            Dim pageHeight As XUnit = XUnit.FromInch(Val(txtHeight.Text))
+            Dim left As Double = XUnit.FromInch(Val(txtLeft.Text)).Point
+            Dim top As Double = XUnit.FromInch(Val(txtTop.Text)).Point
+            Dim boxWidth As Double = pageWidth.Point - left - XUnit.FromInch(Val(txtRight.Text)).Point
+            Dim boxHeight As Double = pageHeight.Point - top - XUnit.FromInch(Val(txtBottom.Text)).Point
+
             For index As Integer = 0 To files.Count - 1
                 bwMergeFiles.ReportProgress(index * 100 \ files.Count, String.Format("Page {0} of {1}", index + 1, files.Count))
                 Dim page As PdfPage = document.AddPage()
-                page.Width = XUnit.FromInch(Val(txtWidth.Text))
-                page.Height = XUnit.FromInch(Val(txtHeight.Text))
-                Dim left As Double = XUnit.FromInch(Val(txtLeft.Text)).Point
-                Dim top As Double = XUnit.FromInch(Val(txtTop.Text)).Point
-                Dim boxWidth As Double = page.Width.Point - left - XUnit.FromInch(Val(txtRight.Text)).Point
-                Dim boxHeight As Double = page.Height.Point - top - XUnit.FromInch(Val(txtBottom.Text)).Point
+                page.Width = pageWidth
+                page.Height = pageHeight
 
                 ' Drawn from a 32-bit copy: PDFsharp can't read indexed images (GIF, palette PNG) under Mono.
                 Using source As Image = Image.FromFile(files(index)), copy As New Bitmap(source), stream As New System.IO.MemoryStream
