@@ -16,7 +16,6 @@ Public NotInheritable Class RegistryStore
 
         Try
             key.SetValue(valueName, value)
-        Catch ex As Exception
         Finally
             key.Close()
         End Try
