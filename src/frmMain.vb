@@ -29,7 +29,7 @@ Public Class frmMain
             Me.Text = "Image2PDF - Image to PDF Torture 2"
         End If
     End Sub
-    Private Sub lcOne_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
         Call LicenseValidator.ShowAboutDialog()
 
