@@ -1,14 +1,14 @@
 Partial Public NotInheritable Class ImagePreviewForm
 
-    Private m_ToLocalImage As String
+    Private m_ImagePath As String
 
     Public Sub New(ByVal imgPath As String)
-        m_ToLocalImage = imgPath
+        m_ImagePath = imgPath
         InitializeComponent()
     End Sub
 
     Private Sub ImagePreviewForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Me.PreviewPictureBox.Load(m_ToLocalImage)
+        Me.PreviewPictureBox.Load(m_ImagePath)
         Me.Width = Me.PreviewPictureBox.Image.Width
         Me.Height = Me.PreviewPictureBox.Image.Height
         Me.Top = CInt(((System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height / 2) - (Me.Height / 2)))

@@ -10,7 +10,7 @@ Public NotInheritable Class ImageViewerForm
 
     Dim _NewPageNumber As String
     Dim _OriginalPageNumber As String
-    Dim _ImageDisplay As String
+    Dim _ImagePath As String
 
     Public Sub New(ByVal Filepath As String, ByVal ThumbnailFilepath As String)
 
@@ -21,7 +21,7 @@ Public NotInheritable Class ImageViewerForm
         ' Tag holds the full source path, and FilePath reads it back from here.
         Tag = Filepath
         FileNameLabel.Text = System.IO.Path.GetFileNameWithoutExtension(Filepath)
-        _ImageDisplay = ThumbnailFilepath
+        _ImagePath = ThumbnailFilepath
 
     End Sub
 
@@ -62,14 +62,14 @@ Public NotInheritable Class ImageViewerForm
     End Sub
 
     Public Function ImagePath() As String
-        Return _ImageDisplay
+        Return _ImagePath
     End Function
 
     Public Sub ImagePath(ByVal ImageFilepath As String)
         ' Loading first means a path that fails to load leaves the previously stored path
         ' unchanged.
         PreviewBox.Load(ImageFilepath)
-        _ImageDisplay = ImageFilepath
+        _ImagePath = ImageFilepath
     End Sub
 
     Public Function FilePath() As String
