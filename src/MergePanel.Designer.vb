@@ -35,15 +35,15 @@ Partial Public NotInheritable Class MergePanel
         Me.Label14 = New System.Windows.Forms.Label
         Me.Label13 = New System.Windows.Forms.Label
         Me.txtTop = New System.Windows.Forms.TextBox
-        Me.lblbot = New System.Windows.Forms.Label
+        Me.lblBottom = New System.Windows.Forms.Label
         Me.txtBottom = New System.Windows.Forms.TextBox
-        Me.lbl = New System.Windows.Forms.Label
+        Me.lblLeft = New System.Windows.Forms.Label
         Me.txtLeft = New System.Windows.Forms.TextBox
         Me.Label17 = New System.Windows.Forms.Label
         Me.txtRight = New System.Windows.Forms.TextBox
         Me.TabPage2 = New System.Windows.Forms.TabPage
         Me.Label9 = New System.Windows.Forms.Label
-        Me.txtAthor = New System.Windows.Forms.TextBox
+        Me.txtAuthor = New System.Windows.Forms.TextBox
         Me.Label8 = New System.Windows.Forms.Label
         Me.txtTitle = New System.Windows.Forms.TextBox
         Me.Label11 = New System.Windows.Forms.Label
@@ -150,9 +150,9 @@ Partial Public NotInheritable Class MergePanel
         Me.TabPage1.Controls.Add(Me.Label14)
         Me.TabPage1.Controls.Add(Me.Label13)
         Me.TabPage1.Controls.Add(Me.txtTop)
-        Me.TabPage1.Controls.Add(Me.lblbot)
+        Me.TabPage1.Controls.Add(Me.lblBottom)
         Me.TabPage1.Controls.Add(Me.txtBottom)
-        Me.TabPage1.Controls.Add(Me.lbl)
+        Me.TabPage1.Controls.Add(Me.lblLeft)
         Me.TabPage1.Controls.Add(Me.txtLeft)
         Me.TabPage1.Controls.Add(Me.Label17)
         Me.TabPage1.Controls.Add(Me.txtRight)
@@ -223,12 +223,12 @@ Partial Public NotInheritable Class MergePanel
         Me.txtTop.Size = New System.Drawing.Size(50, 21)
         Me.txtTop.TabIndex = 3
         '
-        'lblbot
+        'lblBottom
         '
-        Me.lblbot.AutoSize = True
-        Me.lblbot.Location = New System.Drawing.Point(146, 93)
-        Me.lblbot.Name = "lblbot"
-        Me.lblbot.Text = "Bottom"
+        Me.lblBottom.AutoSize = True
+        Me.lblBottom.Location = New System.Drawing.Point(146, 93)
+        Me.lblBottom.Name = "lblBottom"
+        Me.lblBottom.Text = "Bottom"
         '
         'txtBottom
         '
@@ -237,12 +237,12 @@ Partial Public NotInheritable Class MergePanel
         Me.txtBottom.Size = New System.Drawing.Size(50, 21)
         Me.txtBottom.TabIndex = 4
         '
-        'lbl
+        'lblLeft
         '
-        Me.lbl.AutoSize = True
-        Me.lbl.Location = New System.Drawing.Point(6, 120)
-        Me.lbl.Name = "lbl"
-        Me.lbl.Text = "Left"
+        Me.lblLeft.AutoSize = True
+        Me.lblLeft.Location = New System.Drawing.Point(6, 120)
+        Me.lblLeft.Name = "lblLeft"
+        Me.lblLeft.Text = "Left"
         '
         'txtLeft
         '
@@ -268,7 +268,7 @@ Partial Public NotInheritable Class MergePanel
         'TabPage2
         '
         Me.TabPage2.Controls.Add(Me.Label9)
-        Me.TabPage2.Controls.Add(Me.txtAthor)
+        Me.TabPage2.Controls.Add(Me.txtAuthor)
         Me.TabPage2.Controls.Add(Me.Label8)
         Me.TabPage2.Controls.Add(Me.txtTitle)
         Me.TabPage2.Controls.Add(Me.Label11)
@@ -285,12 +285,12 @@ Partial Public NotInheritable Class MergePanel
         Me.Label9.Name = "Label9"
         Me.Label9.Text = "Author"
         '
-        'txtAthor
+        'txtAuthor
         '
-        Me.txtAthor.Location = New System.Drawing.Point(90, 7)
-        Me.txtAthor.Name = "txtAthor"
-        Me.txtAthor.Size = New System.Drawing.Size(170, 21)
-        Me.txtAthor.TabIndex = 0
+        Me.txtAuthor.Location = New System.Drawing.Point(90, 7)
+        Me.txtAuthor.Name = "txtAuthor"
+        Me.txtAuthor.Size = New System.Drawing.Size(170, 21)
+        Me.txtAuthor.TabIndex = 0
         '
         'Label8
         '
@@ -488,7 +488,7 @@ Partial Public NotInheritable Class MergePanel
     Friend WithEvents txtWidth As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents txtAthor As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthor As System.Windows.Forms.TextBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents txtTitle As System.Windows.Forms.TextBox
@@ -505,11 +505,11 @@ Partial Public NotInheritable Class MergePanel
     Friend WithEvents txtKeywords As System.Windows.Forms.TextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents lblbot As System.Windows.Forms.Label
+    Friend WithEvents lblBottom As System.Windows.Forms.Label
     Friend WithEvents txtTop As System.Windows.Forms.TextBox
     Friend WithEvents txtBottom As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents lbl As System.Windows.Forms.Label
+    Friend WithEvents lblLeft As System.Windows.Forms.Label
     Friend WithEvents txtLeft As System.Windows.Forms.TextBox
     Friend WithEvents txtRight As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label

@@ -22,7 +22,7 @@ Partial Public NotInheritable Class MergePanel
             New PrinterItem("A5 (148 x 210 mm)", "5.83x8.27")}
 
         ' Each field shows its setting and writes every change back to it.
-        BindSetting(txtAthor, "Author")
+        BindSetting(txtAuthor, "Author")
         BindSetting(txtTitle, "Title")
         BindSetting(txtSubject, "Subject")
         BindSetting(txtKeywords, "Keyword")
@@ -154,7 +154,7 @@ Partial Public NotInheritable Class MergePanel
     Private Sub bwMergeFiles_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwMergeFiles.DoWork
         Dim files As List(Of String) = CType(e.Argument, List(Of String))
         Using document As New PdfDocument
-            document.Info.Author = txtAthor.Text
+            document.Info.Author = txtAuthor.Text
             document.Info.Title = txtTitle.Text
             document.Info.Subject = txtSubject.Text
             document.Info.Keywords = txtKeywords.Text

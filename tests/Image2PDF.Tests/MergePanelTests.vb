@@ -113,7 +113,7 @@ Public Class MergePanelTests
         Tile(2).PreviousButton.PerformClick()
         panel.txtWidth.Text = "5"
         panel.txtHeight.Text = "7"
-        panel.txtAthor.Text = "Ann Author"
+        panel.txtAuthor.Text = "Ann Author"
         panel.txtTitle.Text = "The Title"
         panel.txtSubject.Text = "Subject"
         panel.txtKeywords.Text = "one two"
@@ -156,7 +156,7 @@ Public Class MergePanelTests
 
     <Fact>
     Public Sub FieldsGoBackIntoSettingsAndReturnAfterClosing()
-        panel.txtAthor.Text = "Kept Author"
+        panel.txtAuthor.Text = "Kept Author"
         panel.txtKeywords.Text = "kept"
         panel.txtTop.Text = "1.5"
         main.Close()
@@ -166,7 +166,7 @@ Public Class MergePanelTests
         Assert.Equal(".25", saved("MarginRight").SerializedValue)
         Using restarted As New frmMain
             restarted.Show()
-            Assert.Equal("Kept Author", restarted.ctlMerger.txtAthor.Text)
+            Assert.Equal("Kept Author", restarted.ctlMerger.txtAuthor.Text)
             Assert.Equal("kept", restarted.ctlMerger.txtKeywords.Text)
             Assert.Equal("1.5", restarted.ctlMerger.txtTop.Text)
             Assert.Equal(".25", restarted.ctlMerger.txtRight.Text)

@@ -27,7 +27,7 @@ Public Class StartAndLicenseTests
         Assert.Equal("Image2PDF - Image to PDF Torture 1", main.Text)
         Assert.Equal(settings.MarginTop, main.ctlMerger.txtTop.Text)
         Assert.Equal(settings.MarginRight, main.ctlMerger.txtRight.Text)
-        Assert.Equal(settings.Author, main.ctlMerger.txtAthor.Text)
+        Assert.Equal(settings.Author, main.ctlMerger.txtAuthor.Text)
         Assert.Equal(6, main.ctlMerger.cboPageSizes.Items.Count)
     End Sub
 
